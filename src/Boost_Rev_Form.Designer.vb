@@ -224,6 +224,7 @@ Partial Class Boost_Rev_Form
         Me.Time.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.Time.DefaultCellStyle = DataGridViewCellStyle10
+        Me.Time.CellTemplate = New Text_Cell()
         Me.Time.HeaderText = "Time"
         Me.Time.Name = "Time"
         Me.Time.Width = 52
@@ -233,6 +234,7 @@ Partial Class Boost_Rev_Form
         Me.PSI.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.PSI.DefaultCellStyle = DataGridViewCellStyle11
+        Me.PSI.CellTemplate = New Text_Cell()
         Me.PSI.HeaderText = "P.S.I."
         Me.PSI.Name = "PSI"
         Me.PSI.Width = 55

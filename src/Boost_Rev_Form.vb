@@ -106,7 +106,7 @@ Public Class Boost_Rev_Form
         myPane3.YAxis.Scale.Max = Max_PSI_AR(intAR_Number)  '<--Default settings exicuted here.
         If Valid_Setting_Data_Found = True Then
             myPane3.YAxis.Scale.Max = Max_Graph_Psi(intAR_Number)
-            myPane3.XAxis.Scale.Max = Max_Graph_Seconds(0)
+            myPane3.XAxis.Scale.Max = Max_Graph_Seconds(intAR_Number)
         Else
             myPane3.XAxis.Scale.Max = 8
             myPane3.YAxis.Scale.Max = Max_PSI_AR(intAR_Number)

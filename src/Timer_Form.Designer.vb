@@ -229,6 +229,7 @@ Partial Class Timer_Form
         DataGridViewCellStyle2.Format = "N2"
         DataGridViewCellStyle2.NullValue = Nothing
         Me.Column1.DefaultCellStyle = DataGridViewCellStyle2
+        Me.Column1.CellTemplate = New Text_Cell()
         Me.Column1.HeaderText = "On Time"
         Me.Column1.Name = "Column1"
         Me.Column1.Width = 75
@@ -239,6 +240,7 @@ Partial Class Timer_Form
         DataGridViewCellStyle3.Format = "N2"
         DataGridViewCellStyle3.NullValue = Nothing
         Me.Off_Time.DefaultCellStyle = DataGridViewCellStyle3
+        Me.Off_Time.CellTemplate = New Text_Cell()
         Me.Off_Time.HeaderText = "Off Time"
         Me.Off_Time.Name = "Off_Time"
         Me.Off_Time.Width = 75
@@ -255,6 +257,7 @@ Partial Class Timer_Form
         DataGridViewCellStyle4.Format = "N0"
         DataGridViewCellStyle4.NullValue = Nothing
         Me.Off_Channel.DefaultCellStyle = DataGridViewCellStyle4
+        Me.Off_Channel.CellTemplate = New Text_Cell()
         Me.Off_Channel.HeaderText = "Off Channel"
         Me.Off_Channel.Name = "Off_Channel"
         Me.Off_Channel.Width = 57
@@ -272,6 +275,7 @@ Partial Class Timer_Form
         DataGridViewCellStyle6.Format = "N0"
         DataGridViewCellStyle6.NullValue = Nothing
         Me.RPM_PSI.DefaultCellStyle = DataGridViewCellStyle6
+        Me.RPM_PSI.CellTemplate = New Text_Cell()
         Me.RPM_PSI.HeaderText = "RPM/PSI"
         Me.RPM_PSI.Name = "RPM_PSI"
         Me.RPM_PSI.Width = 70

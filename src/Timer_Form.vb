@@ -158,6 +158,10 @@ Public Class Timer_Form
 
 
     Public Sub TimerDataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TimerDataGridView.CellValueChanged
+        ' Mono raises this event even when a cell is written with the value it already holds, so the
+        ' cells that Validate_Grid_Data writes are not validated again while it runs.
+        Static validating As Boolean
+        If validating Then Exit Sub
         If TimerDataGridView.CurrentCell Is Nothing Then
             Exit Sub
         End If
@@ -168,7 +172,12 @@ Public Class Timer_Form
             Current_Column = TimerDataGridView.CurrentCell.ColumnIndex
         End If
 
-        Validate_Grid_Data()
+        validating = True
+        Try
+            Validate_Grid_Data()
+        Finally
+            validating = False
+        End Try
 
     End Sub
 
@@ -240,7 +249,8 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
 
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles CopyToolStripMenuItem.Click
-        Clipboard.SetData(DataFormats.Text, TimerDataGridView.CurrentCell.Value)
+        ' Copied as text: Mono's clipboard serializes any other value put under the Text format.
+        Clipboard.SetData(DataFormats.Text, CStr(TimerDataGridView.CurrentCell.Value))
     End Sub
 
     ''' <summary>
@@ -273,8 +283,8 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
 
     ''' <summary>
     ''' Validates the cell at Current_Row and Current_Column, not necessarily CurrentCell. Rejected
-    ''' input is replaced by Current_Cell_Data. Writing a cell here raises CellValueChanged again.
-    ''' The written value passes its own check, so the repeat ends there.
+    ''' input is replaced by Current_Cell_Data. The cells written here are not validated again (see
+    ''' TimerDataGridView_CellValueChanged).
     ''' </summary>
     Public Sub Validate_Grid_Data()
         Dim seconds As Double
