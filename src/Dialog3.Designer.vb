@@ -30,7 +30,7 @@ Partial Class Dialog3
         '
         Me.Instructions_Label.Location = New System.Drawing.Point(12, 9)
         Me.Instructions_Label.Name = "Instructions_Label"
-        Me.Instructions_Label.Size = New System.Drawing.Size(460, 300)
+        Me.Instructions_Label.Size = New System.Drawing.Size(460, 230)
         Me.Instructions_Label.TabIndex = 0
         Me.Instructions_Label.Text = "Each row is one timer channel: its name, on time, off time, off channel enable, off channel, mode and RPM/PSI limit." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
             "Times are in seconds with two decimals, from 0 to 7.99. Type ""On"" in the On Time column to keep the channel on." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & _
@@ -42,7 +42,7 @@ Partial Class Dialog3
         'OK_Button
         '
         Me.OK_Button.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.OK_Button.Location = New System.Drawing.Point(397, 315)
+        Me.OK_Button.Location = New System.Drawing.Point(397, 245)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.TabIndex = 1
@@ -53,7 +53,7 @@ Partial Class Dialog3
         Me.AcceptButton = Me.OK_Button
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(484, 350)
+        Me.ClientSize = New System.Drawing.Size(484, 280)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.Instructions_Label)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog

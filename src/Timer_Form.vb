@@ -518,6 +518,8 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
                 Me.TimerDataGridView.Rows(counter).Cells(7).Style.ForeColor = Drawing.Color.Black
             End If
         Next
+        ' Mono does not repaint a cell when its style changes.
+        Me.TimerDataGridView.Invalidate()
 
     End Sub
 

@@ -4,7 +4,7 @@
 # when it isn't running and adds the queue.
 set -e
 if [ ! -x /usr/lib/cups/backend/cups-pdf ]; then
-    apt-get install -y -qq cups printer-driver-cups-pdf >/dev/null
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -qq cups printer-driver-cups-pdf >/dev/null
 fi
 pgrep -x cupsd >/dev/null || cupsd
 for i in 1 2 3 4 5 6 7 8 9 10; do lpstat -r | grep -q "is running" && break; sleep 1; done

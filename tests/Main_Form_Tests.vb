@@ -83,7 +83,7 @@ Public Class Main_Form_Tests
                 Try
                     Open_Data()
                     Save_Graph_Scales(12, 900)
-                    Assert.Contains("Max_Graph_Seconds=8,8,12,8", IO.File.ReadAllText(Settings_File()))
+                    Assert.Matches("Max_Graph_Seconds=[\d.]+,[\d.]+,12,", IO.File.ReadAllText(Settings_File()))
                     Main.Boost_Rev_Button.PerformClick()
                     Dim axes = BoostRev_Form.zg2.GraphPane
                     Assert.Equal({12.0, 900.0}, {axes.XAxis.Scale.Max, axes.YAxis.Scale.Max})

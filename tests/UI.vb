@@ -128,6 +128,8 @@ Public Module UI
         Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
         IO.Directory.CreateDirectory(folder)
         Dim before = IO.Directory.GetFiles(folder)
+        ' The screen is captured from the display, so all of it must be on the display.
+        print.FindForm().Location = Point.Empty
         Pump()
         print.PerformClick()
         For wait = 1 To 300
