@@ -51,13 +51,18 @@ Public Class Main_Form_Tests
                 Open_Data()
                 Main.Timer_Button.PerformClick()
                 Edit(Tmr_Form.TimerDataGridView, 2, 1, "2.5")
-                Dim saved = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString & ".txt")
-                Answer("Save|" & saved)
-                Main.Save_Button.PerformClick()
-                Assert.Contains("EM2_Timer_Preset_On_Time=65535,250,250,375,", IO.File.ReadAllText(saved))
-                Dim before = Saved_Data()
-                Open_Data(saved)
-                Assert.Equal(before, Saved_Data())
+                Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString)).FullName
+                Dim saved = IO.Path.Combine(folder, "Saved.txt")
+                Try
+                    Answer("Save|" & saved)
+                    Main.Save_Button.PerformClick()
+                    Assert.Contains("EM2_Timer_Preset_On_Time=65535,250,250,375,", IO.File.ReadAllText(saved))
+                    Dim before = Saved_Data()
+                    Open_Data(saved)
+                    Assert.Equal(before, Saved_Data())
+                Finally
+                    IO.Directory.Delete(folder, True)
+                End Try
             End Sub)
     End Sub
 

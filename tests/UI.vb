@@ -54,11 +54,15 @@ Public Module UI
     Public Sub Answer(ByVal ParamArray answers() As String)
         Answered.Clear()
         Dim pending As New Queue(Of String)(answers)
-        Dim last As Form = Nothing
+        Dim last As Form = Nothing, waiting As Form = Nothing, seen As DateTime
         Dim ticker As New Timer With {.Interval = 100}
         AddHandler ticker.Tick, Sub()
                                     Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
                                     If dialog Is Nothing OrElse dialog Is last Then Return
+                                    ' As a user does, answer once the dialog has been open a second: a file
+                                    ' dialog clicked while it still lists its folder stops.
+                                    If dialog IsNot waiting Then waiting = dialog : seen = DateTime.Now
+                                    If DateTime.Now < seen.AddSeconds(1) Then Return
                                     last = dialog
                                     Answered.Add(dialog)
                                     Dim parts = pending.Dequeue().Split("|"c)
