@@ -10,7 +10,7 @@ Public Class Air_Reg_Form
     End Sub
 
     Private Sub Air_Reg_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Cydaza Command Module Data Editor - " + EM2_labelfilename
+        Me.Text = "Command Module Data Editor - " + EM2_labelfilename
         For AR_Number As Integer = 0 To 3
             If EM2_AR_ENABLED(AR_Number) = True Then
                 Dim zgc As New ZedGraph.ZedGraphControl With {.Dock = DockStyle.Fill}

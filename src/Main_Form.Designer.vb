@@ -114,7 +114,7 @@ Partial Class Main_Form
         Me.Controls.Add(Me.Open_Button)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "Main_Form"
-        Me.Text = "Cydaza Command Module Data Editor"
+        Me.Text = "Command Module Data Editor"
         Me.ResumeLayout(False)
 
     End Sub

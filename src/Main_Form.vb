@@ -17,7 +17,7 @@ Public Class Main_Form
             Exit Sub
         End Try
         EM2_labelfilename = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
-        Me.Text = "Cydaza Command Module Data Editor - " & EM2_labelfilename
+        Me.Text = "Command Module Data Editor - " & EM2_labelfilename
 
         ' Screens made from the old data are dropped, so they load the new data when opened again.
         If Tmr_Form IsNot Nothing Then Tmr_Form.Dispose() : Tmr_Form = Nothing
