@@ -5,6 +5,7 @@
 Public Class Air_Reg_Form
 
     Private Sub Air_Reg_Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

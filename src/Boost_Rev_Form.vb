@@ -12,10 +12,11 @@ Imports System.Linq.Enumerable
 Public Class Boost_Rev_Form
 
     ''' <summary>
-    ''' Closing only hides the form, so the one instance and its edited values stay alive until the
-    ''' application exits.
+    ''' Closing by the user only hides the form, so the one instance and its edited values stay
+    ''' alive until the application exits.
     ''' </summary>
     Private Sub Boost_Rev_Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
         e.Cancel = True
     End Sub

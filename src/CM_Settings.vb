@@ -195,9 +195,9 @@ Public Class CM_Settings
                             boardFoundLine = lineCount
                         End If
                         fwName = "[fw " & fw.ToString & "]"
-                        ' Unlike Get_Name, the fw header only counts on the line directly after
-                        ' the board header.
-                        If strInstring.IndexOf(fwName) <> -1 And lineCount = boardFoundLine + 1 Then
+                        ' As in Get_Name, the fw header counts only once the board is found, and
+                        ' only on the line directly after the board header.
+                        If strInstring.IndexOf(fwName) <> -1 And boardFlag And lineCount = boardFoundLine + 1 Then
                             fwFlag = True
                         End If
                         If settingCount = setting Then
@@ -205,9 +205,8 @@ Public Class CM_Settings
                                 Return "Unused"
                             End If
                             ' The two extra characters skip the "; " so "~Pressure; Main line"
-                            ' gives "Main line". A line that ends right at ";" makes Substring
-                            ' throw, and the catch then ends lookups for this table.
-                            Return strInstring.Substring(strInstring.IndexOf(";") + 2, strInstring.Length - strInstring.IndexOf(";") - 2)
+                            ' gives "Main line". A line that ends right at ";" gives "".
+                            Return Mid(strInstring, strInstring.IndexOf(";") + 3)
                         End If
                         If fwFlag And boardFlag Then settingCount += 1
                         strInstring = objReader.ReadLine() ' reads the next line and loops back to check if it is a null string
@@ -242,9 +241,12 @@ Public Class CM_Settings
         Dim s As Size = Me.Size
         ' CopyFromScreen takes whatever is on screen over the form's area, including windows on
         ' top of it and the form's border.
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub PrintButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click

@@ -12,9 +12,10 @@ Public Class Timer_Form
     '=--------------------------------------------------
     Private Sub Timer_Form_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         'used to keep from closing, call main form (stash for later use)
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         Me.Hide()
-        ' Closing is cancelled and the form is only hidden, so the same instance and its grid
-        ' contents are reused when it is shown again.
+        ' Closing by the user is cancelled and the form is only hidden, so the same instance and
+        ' its grid contents are reused when it is shown again.
         e.Cancel = True
     End Sub
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -261,7 +262,8 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
     Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         Dim counter As Integer
         For counter = 0 To (TimerDataGridView.SelectedCells.Count - 1)
-            ' can't paste into off mode bars
+            ' can't paste into off mode bars, nor into the other read-only cells
+            If TimerDataGridView.SelectedCells(counter).ReadOnly Then Continue For
             Current_Cell_Data = TimerDataGridView.SelectedCells(counter).Value
             Current_Column = TimerDataGridView.SelectedCells(counter).ColumnIndex
             Current_Row = TimerDataGridView.SelectedCells(counter).RowIndex
@@ -419,9 +421,12 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
         ' memoryImage is kept for the PrintPage handler, which draws it.
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         CaptureScreen()
@@ -467,9 +472,13 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
             EM2_Timer_Channel_Mode(counter) = EM_Timer_Channel_Mode(counter)
             EM2_Turn_Off_Mode_Array(counter) = EM_Turn_Off_Mode_Array(counter)
 
-            ' Only columns 2 to 6 and the cell locks are refreshed here. Names and the column 7
-            ' cell values keep their current grid contents.
-            Me.TimerDataGridView.Rows(counter).Cells(2).Value = EM2_Timer_Preset_On_Time(counter) / 100
+            ' Columns 2 to 7 and the cell locks are refreshed here. Names keep their current grid
+            ' contents. 65535 is shown as "On", as Form2_Load shows it.
+            If EM2_Timer_Preset_On_Time(counter) = 65535 Then
+                Me.TimerDataGridView.Rows(counter).Cells(2).Value = "On"
+            Else
+                Me.TimerDataGridView.Rows(counter).Cells(2).Value = EM2_Timer_Preset_On_Time(counter) / 100
+            End If
             Me.TimerDataGridView.Rows(counter).Cells(3).Value = EM2_Timer_Preset_Off_Time(counter) / 100
 
             If EM2_Turn_Off_Mode_Array(counter) = 1 Then
@@ -517,6 +526,7 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
                 Me.TimerDataGridView.Rows(counter).Cells(7).Style.BackColor = Nothing
                 Me.TimerDataGridView.Rows(counter).Cells(7).Style.ForeColor = Drawing.Color.Black
             End If
+            Me.TimerDataGridView.Rows(counter).Cells(7).Value = EM2_Timer_Preset_RPM_Pressure(counter)
         Next
         ' Mono does not repaint a cell when its style changes.
         Me.TimerDataGridView.Invalidate()

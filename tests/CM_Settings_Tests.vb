@@ -47,6 +47,12 @@ Public Class CM_Settings_Tests
                 Answer("OK")
                 Assert.Equal("", CM.Get_Description(6, "1.1", 3))
                 Assert.StartsWith("Could not find " & CM.sourceFile, Message(Answered.Single()))
+                ' Board 0's section on the first lines, at the same version, does not start the count.
+                CM.Description_Error = False
+                CM.sourceFile = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString & ".ini")
+                IO.File.WriteAllLines(CM.sourceFile, {"{Board 0}", "[fw 1.1]", "~Timer 1; Timer setting 1", "{Board 6}", "[fw 1.1]", "~Safety Box 1; Safety Box setting 1"})
+                Assert.Equal("Safety Box setting 1", CM.Get_Description(6, "1.1", 1))
+                IO.File.Delete(CM.sourceFile)
             End Sub)
     End Sub
 
