@@ -51,11 +51,11 @@ Public Class CM_Settings
             ChannelDataGrid.Rows.Clear()
             Dim count As Integer = 1
             For Each [set] In EM2_Timer_Settings
-                Dim hexSetting As String = [set]
+                Dim setting As String = [set]
                 ' Element 23 divided by 100 is the firmware version that picks the file section,
                 ' so a stored 123 looks for "[fw 1.23]". Row numbers start at 1, which Get_Name
                 ' and Get_Description need.
-                ChannelDataGrid.Rows.Add(count, hexSetting, String.Format("{0:X}", CInt(hexSetting)), Get_Name(0, EM2_Timer_Settings(23) / 100.0, count), Get_Description(0, CStr(EM2_Timer_Settings(23) / 100.0), count))
+                ChannelDataGrid.Rows.Add(count, setting, String.Format("{0:X}", CInt(setting)), Get_Name(0, EM2_Timer_Settings(23) / 100.0, count), Get_Description(0, CStr(EM2_Timer_Settings(23) / 100.0), count))
                 count += 1
             Next
         End If

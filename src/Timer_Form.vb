@@ -18,7 +18,7 @@ Public Class Timer_Form
         ' its grid contents are reused when it is shown again.
         e.Cancel = True
     End Sub
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Timer_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.TimerDataGridView.Columns(0).ReadOnly = False
         ' Rows come from the count, not from data binding. Every row below is filled from the EM2_
@@ -439,7 +439,7 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
     End Sub
     'print method
 
-    Private Sub printDocument2_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDocument3.PrintPage
+    Private Sub printDocument3_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDocument3.PrintPage
         e.Graphics.DrawImage(memoryImage, 0, 0)
     End Sub
     '''''''''''''''''''''''''''''''''print data------------------------
@@ -473,7 +473,7 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
             EM2_Turn_Off_Mode_Array(counter) = EM_Turn_Off_Mode_Array(counter)
 
             ' Columns 2 to 7 and the cell locks are refreshed here. Names keep their current grid
-            ' contents. 65535 is shown as "On", as Form2_Load shows it.
+            ' contents. 65535 is shown as "On", as Timer_Form_Load shows it.
             If EM2_Timer_Preset_On_Time(counter) = 65535 Then
                 Me.TimerDataGridView.Rows(counter).Cells(2).Value = "On"
             Else
