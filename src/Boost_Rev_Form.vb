@@ -1,12 +1,4 @@
 Imports ZedGraph
-Imports System.Runtime.InteropServices
-Imports System.Linq
-Imports System.Windows.Forms
-Imports System.IO.Ports
-Imports System.Drawing
-Imports System.ComponentModel
-Imports System.Math
-Imports System.Linq.Enumerable
 
 
 Public Class Boost_Rev_Form
@@ -125,9 +117,9 @@ Public Class Boost_Rev_Form
         ' the controls. A 1197x575 client gives a 997x445 graph.
         zg2.Size = New System.Drawing.Size(Me.ClientRectangle.Width - 200, Me.ClientRectangle.Height - 130)
     End Sub
-    Public Function populate_Boost_graph()
+    Public Sub populate_Boost_graph()
 
-        Dim list3 As Object = New PointPairList(), list4 As Object = New PointPairList()
+        Dim list3 As New PointPairList()
 
         ' Get a reference to the GraphPane instance in the ZedGraphControl
         Dim myPane3 As GraphPane = zg2.GraphPane
@@ -149,13 +141,13 @@ Public Class Boost_Rev_Form
             list3.Add(Rev_Extracted, PSI_Extracted)
 
         Next
-        Dim myCurve3 As LineItem = myPane3.AddCurve("", list3, System.Drawing.Color.Blue, SymbolType.Circle)
+        myPane3.AddCurve("", list3, System.Drawing.Color.Blue, SymbolType.Circle)
         myPane3.Chart.Fill = New Fill(System.Drawing.Color.White, System.Drawing.Color.LightGoldenrodYellow, 45.0F)
         ' Fill the axis background with a gradient
         myPane3.Fill = New Fill(System.Drawing.Color.White, System.Drawing.Color.FromArgb(220, 220, 255), 45.0F)
         BoostRevDataGridView.FirstDisplayedScrollingColumnIndex = 0 ' hide x value put this in as result of movement of gridview janky thing.
 
-    End Function
+    End Sub
 
     Private Sub Boost_Rate_Box_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Boost_Rate_Box.ValueChanged
         ' A rate of 1.5 is stored as 1500 and copied into PSI(7), outside the six sorted points.
@@ -181,7 +173,6 @@ Public Class Boost_Rev_Form
         Dim Boost_Curve_Pane As LineItem = CType(myPane3.CurveList(0), LineItem)
         'CHECK TO SEE IF IT'S GOING TO BE NUMERIC
         intAR_Number = 2
-        Dim Boost_Entry As Double
         If Boost_Current_Column = 1 Or Boost_Current_Column = 2 Then
             ' A non-numeric entry is restored and nothing is written. An out-of-range entry is
             ' restored and the loop below still runs.
@@ -189,7 +180,6 @@ Public Class Boost_Rev_Form
                 BoostRevDataGridView.CurrentCell.Value = Boost_Current_Cell_Data
                 Exit Sub
             End If
-            Boost_Entry = BoostRevDataGridView.CurrentCell.Value
             If Boost_Current_Column = 1 Then 'From Editor to data Array
                 BoostRevDataGridView.FirstDisplayedScrollingColumnIndex = 0 ' hide x value put this in as result of movement of gridview janky thing.
                 If CDbl(BoostRevDataGridView.CurrentCell.Value) < 0 Then BoostRevDataGridView.CurrentCell.Value = Boost_Current_Cell_Data 'Replaces entry with current data
@@ -225,7 +215,6 @@ Public Class Boost_Rev_Form
 
         intAR_Number = 2
         Dim myPane3 As GraphPane = zg2.GraphPane
-        Dim Rev_Curve_Pane As LineItem = CType(myPane3.CurveList(0), LineItem)
         ' The only curve is removed and rebuilt, which keeps CurveList(0) pointing at the curve
         ' that the edit handlers read.
         myPane3.CurveList.Clear()
@@ -264,7 +253,6 @@ Public Class Boost_Rev_Form
     Private Function zg2_PointEditEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String Handles zg2.PointEditEvent
         Dim myPane3 As GraphPane = zg2.GraphPane
         intAR_Number = 2
-        Dim Curve_Name As String = curve.Label.Text
         Dim Rev_Curve_Pane As LineItem = CType(myPane3.CurveList(0), LineItem)
         AR_Max_Channel = 6
         For AR_Max_Channel_Counter As Integer = 1 To AR_Max_Channel
@@ -302,6 +290,5 @@ Public Class Boost_Rev_Form
         If Regulator_Form Is Nothing Then Regulator_Form = New Air_Reg_Form() : Regulator_Form.Show() Else Regulator_Form.Show()
         Me.Hide()
     End Sub
-    Private WithEvents printDocument3 As New System.Drawing.Printing.PrintDocument
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Windows
 Imports System.Drawing.Printing
 
 ''' <summary>
@@ -56,7 +55,6 @@ Public Class Timer_Form
             Button7.Enabled = True
         End If
 
-        Dim EM2_Turn_Off_Mode_Bits(0 To 32) As BitArray  'EARLY BINDING
         ' Runs before the loop, which reads EM2_Turn_Off_Mode_Array per channel.
         DecToBin(EM2_Turn_Off_Mode, 32)
 
@@ -289,7 +287,6 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
     ''' TimerDataGridView_CellValueChanged).
     ''' </summary>
     Public Sub Validate_Grid_Data()
-        Dim seconds As Double
         If TimerDataGridView.CurrentCell Is Nothing Then
             Exit Sub
         End If
@@ -301,7 +298,6 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
 
         If Current_Column = 2 Then
             If IsNumeric(TimerDataGridView.Item(Current_Column, Current_Row).Value) Then
-                seconds = TimerDataGridView.Item(Current_Column, Current_Row).Value
                 ' The accepted range is 0 to EM2_Max_Seconds - 0.01, inclusive. For example, a
                 ' maximum of 100 allows up to 99.99.
                 If CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) < 0 Or CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) > (EM2_Max_Seconds - 0.01) Then
@@ -330,7 +326,6 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
         End If
 
         If Current_Column = 3 Then
-            seconds = TimerDataGridView.Item(Current_Column, Current_Row).Value
             If CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) < 0 Or CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) > (EM2_Max_Seconds - 0.01) Then
                 Me.TimerDataGridView.Item(Current_Column, Current_Row).Value = Current_Cell_Data
             ElseIf Current_Column = 3 Then
@@ -345,7 +340,6 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
 
 
         If Current_Column = 5 Then
-            seconds = TimerDataGridView.Item(Current_Column, Current_Row).Value
             ' The off channel must be from 1 to EM2_Max_Timer_Channel, inclusive.
             If CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) < 1 Or CDbl(TimerDataGridView.Item(Current_Column, Current_Row).Value) > EM2_Max_Timer_Channel Then
                 Me.TimerDataGridView.Item(Current_Column, Current_Row).Value = Current_Cell_Data
@@ -354,7 +348,6 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
         End If
 
         If Current_Column = 7 Then 'RPM or PSI
-            seconds = TimerDataGridView.Item(Current_Column, Current_Row).Value
             ' The limit depends on this row's mode in column 6.
             If TimerDataGridView.Rows(Current_Row).Cells(6).Value = "RPM" Then
                 Max = EM2_Max_RPM
