@@ -32,7 +32,7 @@ Public Class Air_Reg_Form
                     myPane.XAxis.Scale.Max = Max_Graph_Seconds(AR_Number)
                     myPane.YAxis.Scale.Max = Max_Graph_Psi(AR_Number)
                 Else
-                    myPane.XAxis.Scale.Max = 8
+                    myPane.XAxis.Scale.Max = Max_Seconds_AR(AR_Number)
                     myPane.YAxis.Scale.Max = Max_PSI_AR(AR_Number)
                 End If
                 zgc.AxisChange()

@@ -101,7 +101,7 @@ Public Class Boost_Rev_Form
             myPane3.YAxis.Scale.Max = Max_Graph_Psi(intAR_Number)
             myPane3.XAxis.Scale.Max = Max_Graph_Seconds(intAR_Number)
         Else
-            myPane3.XAxis.Scale.Max = 8
+            myPane3.XAxis.Scale.Max = Max_Seconds_AR(intAR_Number)
             myPane3.YAxis.Scale.Max = Max_PSI_AR(intAR_Number)
         End If
 
@@ -224,7 +224,7 @@ Public Class Boost_Rev_Form
             myPane3.YAxis.Scale.Max = Max_Graph_Psi(intAR_Number)
             myPane3.XAxis.Scale.Max = Max_Graph_Seconds(intAR_Number)
         Else
-            myPane3.XAxis.Scale.Max = 8
+            myPane3.XAxis.Scale.Max = Max_Seconds_AR(intAR_Number)
             myPane3.YAxis.Scale.Max = Max_PSI_AR(intAR_Number)
         End If
         zg2.Refresh()

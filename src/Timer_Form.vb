@@ -396,7 +396,7 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
         If MsgBox("Are you sure you want to load defaults? This will overwrite your data.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Dim counter As Int16
 
-            For counter = 1 To 24
+            For counter = 1 To EM2_Timer_Channels
                 EM2_Timer_Preset_On_Time(counter - 1) = 799
                 EM2_Timer_Preset_Off_Time(counter - 1) = 799
 
@@ -457,7 +457,7 @@ ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Open
         EM2_Turn_Off_Mode = EM_Turn_Off_Mode
         DecToBin_EM(EM_Turn_Off_Mode, 32)
 
-        For counter = 0 To 23
+        For counter = 0 To EM2_Timer_Channels - 1
             EM2_Timer_Preset_On_Time(counter) = EM_Timer_Preset_On_Time(counter)
             EM2_Timer_Preset_Off_Time(counter) = EM_Timer_Preset_Off_Time(counter)
             EM2_Timer_Preset_RPM_Pressure(counter) = EM_Timer_Preset_RPM_Pressure(counter) 'integer
