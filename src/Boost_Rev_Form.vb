@@ -170,7 +170,7 @@ Public Class Boost_Rev_Form
     Private Sub BoostRevDataGridView_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles BoostRevDataGridView.CellEndEdit
         'Instance 1 to tack readings from pane and bring it over to array
         Dim myPane3 As GraphPane = zg2.GraphPane
-        Dim Boost_Curve_Pane As LineItem = CType(myPane3.CurveList(0), LineItem)
+        Dim Boost_Curve As LineItem = CType(myPane3.CurveList(0), LineItem)
         'CHECK TO SEE IF IT'S GOING TO BE NUMERIC
         intAR_Number = 2
         If Boost_Current_Column = 1 Or Boost_Current_Column = 2 Then
@@ -198,8 +198,8 @@ Public Class Boost_Rev_Form
                 EM2_AR_Values(intAR_Number).On_Time(Boost_Entries) = Math.Round(BoostRevDataGridView.Rows(Boost_Entries).Cells(1).Value * 100, 2)
                 EM2_AR_Values(intAR_Number).PSI(Boost_Entries) = BoostRevDataGridView.Rows(Boost_Entries).Cells(2).Value
 
-                Boost_Curve_Pane.Points.Item(Boost_Entries).X = EM2_AR_Values(intAR_Number).On_Time(Boost_Entries) / 100
-                Boost_Curve_Pane.Points.Item(Boost_Entries).Y = EM2_AR_Values(intAR_Number).PSI(Boost_Entries)
+                Boost_Curve.Points.Item(Boost_Entries).X = EM2_AR_Values(intAR_Number).On_Time(Boost_Entries) / 100
+                Boost_Curve.Points.Item(Boost_Entries).Y = EM2_AR_Values(intAR_Number).PSI(Boost_Entries)
             Next
         End If 'End of package from data grid to der array
         ' On_Time is the key and PSI moves with it, so each pair stays together. Only index 0 to 5
@@ -253,21 +253,21 @@ Public Class Boost_Rev_Form
     Private Function zg2_PointEditEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String Handles zg2.PointEditEvent
         Dim myPane3 As GraphPane = zg2.GraphPane
         intAR_Number = 2
-        Dim Rev_Curve_Pane As LineItem = CType(myPane3.CurveList(0), LineItem)
+        Dim Rev_Curve As LineItem = CType(myPane3.CurveList(0), LineItem)
         AR_Max_Channel = 6
         For AR_Max_Channel_Counter As Integer = 1 To AR_Max_Channel
-            If Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y < 0 Then Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y = 0
-            If Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).X > Max_Seconds_AR(intAR_Number) Then Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).X = Max_Seconds_AR(intAR_Number)
-            If Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y > Max_PSI_AR(intAR_Number) Then Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y = Max_PSI_AR(intAR_Number)
+            If Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y < 0 Then Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y = 0
+            If Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).X > Max_Seconds_AR(intAR_Number) Then Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).X = Max_Seconds_AR(intAR_Number)
+            If Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y > Max_PSI_AR(intAR_Number) Then Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y = Max_PSI_AR(intAR_Number)
             ' This catches a point dragged left of zero, which the upper-bound clamp does not. Its
             ' time is stored as 0.
-            If Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).X * 100 <= 0 Then
+            If Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).X * 100 <= 0 Then
                 EM2_AR_Values(intAR_Number).On_Time(AR_Max_Channel_Counter - 1) = 0
-                EM2_AR_Values(intAR_Number).PSI(AR_Max_Channel_Counter - 1) = Int(Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y)
+                EM2_AR_Values(intAR_Number).PSI(AR_Max_Channel_Counter - 1) = Int(Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y)
             Else
-                EM2_AR_Values(intAR_Number).PSI(AR_Max_Channel_Counter - 1) = Int(Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).Y)
+                EM2_AR_Values(intAR_Number).PSI(AR_Max_Channel_Counter - 1) = Int(Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).Y)
                 ' Int drops the fraction, so X = 1.237 is stored as 123 and Y = 40.9 as 40.
-                EM2_AR_Values(intAR_Number).On_Time(AR_Max_Channel_Counter - 1) = Int(Rev_Curve_Pane.Points.Item(AR_Max_Channel_Counter - 1).X * 100)
+                EM2_AR_Values(intAR_Number).On_Time(AR_Max_Channel_Counter - 1) = Int(Rev_Curve.Points.Item(AR_Max_Channel_Counter - 1).X * 100)
             End If
         Next
 
